@@ -8,10 +8,10 @@ mkdir -p run
 
 read -r version cluster status _ < <(pg_lsclusters -h | head -n 1 | awk '{print $1, $2, $4}')
 [ "$status" = online ] || pg_ctlcluster "$version" "$cluster" start
-as_postgres() { runuser -u postgres -- psql -qtAc "$1"; }
+as_postgres() { (cd / && runuser -u postgres -- psql -qtAc "$1"); }
 [ -n "$(as_postgres "SELECT 1 FROM pg_roles WHERE rolname = 'billing'")" ] || as_postgres "CREATE ROLE billing LOGIN PASSWORD 'billing'"
 [ -n "$(as_postgres "SELECT 1 FROM pg_database WHERE datname = 'billing'")" ] || as_postgres "CREATE DATABASE billing OWNER billing"
-PGPASSWORD=billing psql -h 127.0.0.1 -U billing -d billing -v ON_ERROR_STOP=1 -q -f db/refund.sql
+PGPASSWORD=billing PGOPTIONS=--client-min-messages=warning psql -h 127.0.0.1 -U billing -d billing -v ON_ERROR_STOP=1 -q -f db/refund.sql
 
 dotnet build src/App.vbproj -nologo -v q
 
