@@ -13,6 +13,15 @@ as_postgres() { (cd / && runuser -u postgres -- psql -qtAc "$1"); }
 [ -n "$(as_postgres "SELECT 1 FROM pg_database WHERE datname = 'billing'")" ] || as_postgres "CREATE DATABASE billing OWNER billing"
 PGPASSWORD=billing PGOPTIONS=--client-min-messages=warning psql -h 127.0.0.1 -U billing -d billing -v ON_ERROR_STOP=1 -q -f db/refund.sql
 
+npm install --no-audit --no-fund --silent
+js=src/jqueryui/js css=src/jqueryui/css/cupertino
+mkdir -p "$js" "$css"
+cp node_modules/jquery/tmp/jquery.js "$js/jquery-1.8.2.js"
+# The package's jquery-ui.js opens with a require('jquery') line for Node; the browser build is the rest.
+tail -n +2 node_modules/jquery-ui/jquery-ui.js > "$js/jquery-ui-1.10.0.custom.js"
+cp node_modules/jquery-ui-timepicker-addon/dist/jquery-ui-timepicker-addon.js "$js/"
+cp node_modules/jquery-ui/themes/cupertino/jquery-ui.css "$css/jquery-ui-1.10.0.custom.css"
+cp -r node_modules/jquery-ui/themes/cupertino/images "$css/"
 dotnet build src/App.vbproj -nologo -v q
 
 [ -f run/mono.pid ] && kill "$(cat run/mono.pid)" 2>/dev/null || true
