@@ -15,7 +15,7 @@ Public Class RefundPaymentTests
     Public Shared ReadOnly SourceFolder As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../../src"))
     Private Shared ReadOnly Client As New HttpClient
 
-    Public Shared Function FieldValue(ByVal html As String, ByVal id As String) As String
+    Private Shared Function FieldValue(ByVal html As String, ByVal id As String) As String
         Return Regex.Match(html, "id=""" & id & """[^>]*?value=""([^""]*)""").Groups(1).Value
     End Function
 
