@@ -122,7 +122,7 @@ Partial Class Billing_RefundPayment
             ddlBank.Items.Insert(0, New ListItem("--Select--", "0"))
         End If
 
-        Dim val As String = ddlBankpymt.SelectedValue.ToString()
+        Dim val As String = ddlBankpymt.SelectedValue
         ' Only the first comma-separated part decides the bank field. "B" shows the bank list and
         ' hides the free-text name.
         Dim values As String() = val.Split(","c)
